@@ -1,0 +1,97 @@
+Imports System.Diagnostics.Process
+
+Module Buscar_Nome_Aplicativos_Em_Pastas
+    Function BuscarNomeAplicativos_Em_Pasta(ByVal pasta)
+        Dim ExeculDatual As String
+        ExeculDatual = ""
+        For Each NomeArquivo As String In IO.Directory.GetFiles(pasta, "*.exe")
+            Dim SExeculDatual As String
+            SExeculDatual = Replace(NomeArquivo, "" & pasta & "", "")
+            ExeculDatual = Replace(SExeculDatual, ".exe", "")
+            Dim Executavel As String
+            Executavel = Replace(NomeArquivo, ".exe", "")
+            KillExecultavel(Executavel)
+        Next
+        ' Returns the name of the last .exe listed, without extension, or "" when the folder has
+        ' none; every .exe found is killed on the way.
+        Return ExeculDatual
+    End Function
+
+    Public Sub RenomearAlpicativo(ByVal NomeAplicativo)
+        Try
+            ' The name is cut to five characters, so "ABCDEddMMyyyy" becomes "ABCDE" and the file
+            ' renamed is ABCDE.exe.
+            If NomeAplicativo.count > 5 Then
+                NomeAplicativo = NomeAplicativo.Substring(0, 5)
+            End If
+            Dim Contador As Integer
+            Contador = 0
+            Dim Data As String
+            Data = Now.ToString("ddMMyyyy")
+            ' The target is a bare file name, not a path; if it already exists, RenameFile throws
+            ' and the outer Catch skips the restart.
+            My.Computer.FileSystem.RenameFile(My.Settings.PastaSatBelsaRia & NomeAplicativo & ".exe", NomeAplicativo & "" & Data & ".exe")
+            NomeAplicativo = BuscarNomeAplicativos_Em_Pasta(My.Settings.PastaSatBelsaRia)
+
+            Dim Contador2 As Integer
+            Contador2 = 0
+            For Each Proccess As Process In Process.GetProcesses
+                If Proccess.ProcessName = NomeAplicativo Then
+                    Contador = Contador + 1
+                End If
+            Next
+            If Contador = 0 Then
+                Try
+                    Dim caminhoApp As String
+                    caminhoApp = My.Settings.PastaSatBelsaRia & NomeAplicativo & ".exe"
+                    Dim pInfo As New ProcessStartInfo(caminhoApp)
+
+                    pInfo.WindowStyle = ProcessWindowStyle.Hidden
+                    Process.Start(pInfo)
+                Catch ex As Exception
+                End Try
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+    Public Sub VerificarSatBelsaRiaDepoisTempoEspera()
+        Try
+            Dim Contador As Integer
+            Contador = 0
+            Dim AplicativoOff As String
+            AplicativoOff = BuscarNomeAplicativos_Em_Pasta(My.Settings.PastaSatBelsaRia)
+            Dim Proccess As Process
+            Dim Contador2 As Integer
+            Contador2 = 0
+            For Each Proccess In Process.GetProcesses
+                If Proccess.ProcessName = AplicativoOff Then
+                    Contador = Contador + 1
+                End If
+            Next
+            If Contador = 0 Then
+                RenomearAlpicativo(AplicativoOff)
+                Try
+                    Dim caminhoApp As String
+                    caminhoApp = My.Settings.PastaSatBelsaRia & AplicativoOff & ".exe"
+                    Dim pInfo As New ProcessStartInfo(caminhoApp)
+
+                    pInfo.WindowStyle = ProcessWindowStyle.Hidden
+                    Process.Start(pInfo)
+                Catch ex As Exception
+                End Try
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+    Private Sub KillExecultavel(ByVal Execultavel)
+        Dim info As New ProcessStartInfo("taskkill", "/F /IM " & Execultavel & ".exe")
+        info.WindowStyle = ProcessWindowStyle.Hidden
+        Dim proc As New Process()
+        proc.StartInfo = info
+        proc.Start()
+        ' Waits so the kill finishes before the caller renames or restarts anything.
+        proc.WaitForExit()
+    End Sub
+End Module
