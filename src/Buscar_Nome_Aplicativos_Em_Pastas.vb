@@ -21,7 +21,7 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
         Try
             ' The name is cut to five characters, so "ABCDEddMMyyyy" becomes "ABCDE" and the file
             ' renamed is ABCDE.exe.
-            If NomeAplicativo.count > 5 Then
+            If NomeAplicativo.Length > 5 Then
                 NomeAplicativo = NomeAplicativo.Substring(0, 5)
             End If
             Dim Contador As Integer

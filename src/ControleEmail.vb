@@ -24,7 +24,7 @@ Module ControleEmail
         Try
             ' A 5-character name plus the 8-digit ddMMyyyy suffix gives 13 characters, and cutting
             ' to five drops that suffix again before the next rename.
-            If NomeAplicativo.count > 5 Then NomeAplicativo = NomeAplicativo.Substring(0, 5)
+            If NomeAplicativo.Length > 5 Then NomeAplicativo = NomeAplicativo.Substring(0, 5)
             Dim VerificarVezes As Integer = 0
 
             Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")

@@ -23,7 +23,7 @@ Module ControleImpressaobelsaRia
         Try
             ' ddMMyyyy adds 8 digits, so a five-character name becomes 13 characters. Taking the
             ' first five strips that suffix again before the next rename.
-            If NomeAplicativo.count > 5 Then NomeAplicativo = NomeAplicativo.Substring(0, 5)
+            If NomeAplicativo.Length > 5 Then NomeAplicativo = NomeAplicativo.Substring(0, 5)
             Dim VerificarVezes As Integer = 0
 
             Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")

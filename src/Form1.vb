@@ -34,15 +34,15 @@ Public Class Form1
             ' A default is written only when the setting is empty, and saved at once so it
             ' persists across restarts.
             If My.Settings.PastaSatBelsaRia = "" Then
-                My.Settings.PastaSatBelsaRia = "C:\Taltedex_\exeSatBelsaRia"
+                My.Settings.PastaSatBelsaRia = "C:\Taltedex_\exeSatBelsaRia\"
                 My.Settings.Save()
             End If
             If My.Settings.PastaEmailBelsaRia = "" Then
-                My.Settings.PastaEmailBelsaRia = "C:\Taltedex_\exeEmailAutomatico"
+                My.Settings.PastaEmailBelsaRia = "C:\Taltedex_\exeEmailAutomatico\"
                 My.Settings.Save()
             End If
             If My.Settings.PastaImpressaoBelsaRia = "" Then
-                My.Settings.PastaImpressaoBelsaRia = "C:\Taltedex_\exeImpressaoBelsaRia"
+                My.Settings.PastaImpressaoBelsaRia = "C:\Taltedex_\exeImpressaoBelsaRia\"
                 My.Settings.Save()
             End If
             If My.Settings.HoraInicio = "" Then
@@ -147,7 +147,7 @@ Public Class Form1
             ' app rather than only checking it.
             Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaEmailBelsaRia))
 
-            For Each process In Process.GetProcesses()
+            For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo Then
                     contador = contador + 1
                 End If
@@ -185,7 +185,7 @@ Public Class Form1
             Dim contador As Integer = 0
             Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaImpressaoBelsaRia))
 
-            For Each process In Process.GetProcesses()
+            For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo Then
                     contador = contador + 1
                 End If
@@ -220,7 +220,7 @@ Public Class Form1
             Dim contador As Integer = 0
             Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaSatBelsaRia))
 
-            For Each process In Process.GetProcesses()
+            For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo Then
                     contador = contador + 1
                 End If
@@ -257,9 +257,9 @@ Public Class Form1
     ''' <summary>
     ''' Returns the name of the last .exe found in the folder, without ".exe", and as a side effect
     ''' force-kills every .exe in that folder through taskkill. With the default folder
-    ''' "C:\Taltedex_\exeSatBelsaRia" and a file "App.exe" inside, the result is "\App": the folder
-    ''' text is removed but its separator stays. An empty folder returns "", and a missing folder
-    ''' throws, which every caller's Try swallows.
+    ''' "C:\Taltedex_\exeSatBelsaRia\" and a file "App.exe" inside, the result is "App": the folder
+    ''' text, which ends with its separator, is removed. An empty folder returns "", and a missing
+    ''' folder throws, which every caller's Try swallows.
     ''' </summary>
     Private Function BuscarNomeExeMaIs_Brasil(pasta)
         Dim arquivos() As String
@@ -300,10 +300,8 @@ Public Class Form1
             Dim contador As Integer = 0
             Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaSatBelsaRia))
 
-            For Each process In Process.GetProcesses()
-                ' The returned name starts with "\" whenever the stored folder has no trailing
-                ' separator, so it is stripped before comparing with ProcessName, which never
-                ' holds one.
+            For Each process As Process In Process.GetProcesses()
+                ' ProcessName never holds a "\", so none is left in the name compared with it.
                 If process.ProcessName = nomeAplicativo.Replace("\", "") Then ' I used this line of code to specify the process i needed to kill, ur welcome to edit..
                     process.Kill() 'And this line is used to kill the needed process..
                     contador = contador + 1
@@ -319,7 +317,7 @@ Public Class Form1
             Dim contador As Integer = 0
             Dim nomeAplicativo As String = CStr(NomeAplicativoInformado)
 
-            For Each process In Process.GetProcesses()
+            For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo Then
                     contador = contador + 1
                 End If
@@ -327,9 +325,8 @@ Public Class Form1
 
             If contador = 0 Then
                 Try
-                    ' Pasta is joined to the name by plain concatenation, so either Pasta ends
-                    ' with a separator or the name starts with "\", as BuscarNomeExeMaIs_Brasil
-                    ' returns it.
+                    ' Pasta is joined to the name by plain concatenation, so Pasta ends with a
+                    ' separator, as the folder settings do.
                     Dim Aplicativo As String = CStr(Pasta & nomeAplicativo & ".exe")
 
                     Dim PInfor As New ProcessStartInfo(Aplicativo)
@@ -422,7 +419,7 @@ Public Class Form1
             Dim contador As Integer = 0
             Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaImpressaoBelsaRia))
 
-            For Each process In Process.GetProcesses()
+            For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo.Replace("\", "") Then ' I used this line of code to specify the process i needed to kill, ur welcome to edit..
                     process.Kill() 'And this line is used to kill the needed process..
                     contador = contador + 1
@@ -439,7 +436,7 @@ Public Class Form1
             Dim contador As Integer = 0
             Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaEmailBelsaRia))
 
-            For Each process In Process.GetProcesses()
+            For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo.Replace("\", "") Then ' I used this line of code to specify the process i needed to kill, ur welcome to edit..
                     process.Kill() 'And this line is used to kill the needed process..
                     contador = contador + 1
@@ -502,7 +499,7 @@ Public Class Form1
     Private Sub BuscarPastaSat_Click(sender As Object, e As EventArgs) Handles BuscarPastaSat.Click
         Try
             If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                txtCaminhoSat.Text = FolderBrowserDialog1.SelectedPath
+                txtCaminhoSat.Text = FolderBrowserDialog1.SelectedPath & IO.Path.DirectorySeparatorChar
                 ' The setting is saved before the close thread starts, so FecharAplicativoSat
                 ' reads the new folder and kills the .exe files there.
                 My.Settings.PastaSatBelsaRia = txtCaminhoSat.Text
@@ -535,7 +532,7 @@ Public Class Form1
     Private Sub BuscarPastaEmail_Click(sender As Object, e As EventArgs) Handles BuscarPastaEmail.Click
         Try
             If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                txtCaminhoEmailbelsaRia.Text = FolderBrowserDialog1.SelectedPath
+                txtCaminhoEmailbelsaRia.Text = FolderBrowserDialog1.SelectedPath & IO.Path.DirectorySeparatorChar
                 My.Settings.PastaEmailBelsaRia = txtCaminhoEmailbelsaRia.Text
                 My.Settings.Save()
                 ' The new e-mail folder is already saved, so the close and the restart both act on
@@ -562,7 +559,7 @@ Public Class Form1
     Private Sub BuscarPastaImpressao_Click(sender As Object, e As EventArgs) Handles BuscarPastaImpressao.Click
         Try
             If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                txtCaminhoImpressaoBelsaRia.Text = FolderBrowserDialog1.SelectedPath
+                txtCaminhoImpressaoBelsaRia.Text = FolderBrowserDialog1.SelectedPath & IO.Path.DirectorySeparatorChar
                 My.Settings.PastaImpressaoBelsaRia = txtCaminhoImpressaoBelsaRia.Text
                 My.Settings.Save()
                 ' The new printing folder is already saved, so the close and the restart both act

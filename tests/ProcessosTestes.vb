@@ -1,0 +1,85 @@
+''' <summary>Closing, opening and renaming the three programs, as Form1 and the modules do it.</summary>
+Public Class ProcessosTestes
+    Inherits Testes
+
+    <Fact>
+    Sub Fechar_EndsTheProgramOfEachFolderAndNoOther()
+        Configuracao.PastaSatBelsaRia = Pasta("SATBR")
+        Configuracao.PastaEmailBelsaRia = Pasta("EMAIL")
+        Configuracao.PastaImpressaoBelsaRia = Pasta("IMPRESSAO")
+        Dim Outra = Pasta("SATBR") & "SATBR.exe"
+        Dim Programas = {Configuracao.PastaSatBelsaRia & "SATBR.exe", Configuracao.PastaEmailBelsaRia & "EMAIL.exe", Configuracao.PastaImpressaoBelsaRia & "IMPRESSAO.exe", Outra}
+        For Each Programa In Programas
+            Process.Start(Programa)
+        Next
+        Assert.All(Programas, Sub(p) Assert.True(Rodando(p)))
+
+        Dim Janela = MyProject.Forms.Form1
+        Janela.FecharAplicativoSat(Nothing)
+        Janela.FecharEmailBelsaRia()
+        Janela.FecharImpressaoBelsaRia()
+
+        Assert.Equal({False, False, False, True}, Programas.Select(Function(p) Rodando(p)).ToArray())
+    End Sub
+
+    <Theory>
+    <InlineData("MonitoirarSat", "PastaSatBelsaRia", "SATBR")>
+    <InlineData("MonitoirarEmail", "PastaEmailBelsaRia", "EMAIL")>
+    <InlineData("MonitoirarImpressaoBelsaRia", "PastaImpressaoBelsaRia", "IMPRESSAO")>
+    Sub Monitorar_StartsTheProgramThenRenamesItWithTheDateAndRunsIt(Metodo As String, Chave As String, Nome As String)
+        Dim Folder = Pasta(Nome)
+        Configuracao(Chave) = Folder
+
+        Chamar(MyProject.Forms.Form1, Metodo)
+
+        Assert.Equal({Nome & Data & ".exe"}, IO.Directory.GetFiles(Folder).Select(Function(f) IO.Path.GetFileName(f)).ToArray())
+        Assert.True(Rodando(Folder & Nome & Data & ".exe"))
+    End Sub
+
+    <Fact>
+    Sub IniciarSatForm_ClosesAndReopensAllThree()
+        Configuracao.PastaSatBelsaRia = Pasta("SATBR")
+        Configuracao.PastaEmailBelsaRia = Pasta("EMAIL")
+        Configuracao.PastaImpressaoBelsaRia = Pasta("IMPRESSAO")
+        Dim Antigos = {Process.Start(Configuracao.PastaSatBelsaRia & "SATBR.exe"), Process.Start(Configuracao.PastaEmailBelsaRia & "EMAIL.exe"), Process.Start(Configuracao.PastaImpressaoBelsaRia & "IMPRESSAO.exe")}
+        Dim Janela = MyProject.Forms.Form1
+
+        Chamar(Janela, "IniciarSatForm")
+        Aguardar(Janela)
+
+        Assert.All(Antigos, Sub(p) Assert.True(p.HasExited))
+        Assert.True(Rodando(Configuracao.PastaSatBelsaRia & "SATBR" & Data & ".exe"))
+        Assert.True(Rodando(Configuracao.PastaEmailBelsaRia & "EMAIL" & Data & ".exe"))
+        Assert.True(Rodando(Configuracao.PastaImpressaoBelsaRia & "IMPRESSAO" & Data & ".exe"))
+    End Sub
+
+    <Fact>
+    Sub ReabrirAblicativo_StartsTheProgramWhenNoneRuns()
+        Dim Folder = Pasta("EMAIL")
+
+        MyProject.Forms.Form1.ReabrirAblicativo(Folder, "EMAIL")
+
+        Assert.True(Rodando(Folder & "EMAIL.exe"))
+    End Sub
+
+    <Fact>
+    Sub FoldersWithoutProgramOrMissing_StartNothingAndThrowNothing()
+        Dim Vazia = Pasta()
+        For Each Folder In {Vazia, Base & "/nao-existe/"}
+            Configuracao.PastaSatBelsaRia = Folder
+            Configuracao.PastaEmailBelsaRia = Folder
+            Configuracao.PastaImpressaoBelsaRia = Folder
+            Dim Janela = MyProject.Forms.Form1
+            Janela.FecharAplicativoSat(Nothing)
+            Janela.FecharEmailBelsaRia()
+            Janela.FecharImpressaoBelsaRia()
+            For Each Metodo In {"MonitoirarSat", "MonitoirarEmail", "MonitoirarImpressaoBelsaRia"}
+                Chamar(Janela, Metodo)
+            Next
+            Janela.ReabrirAblicativo(Folder, "SATBR")
+        Next
+
+        Assert.Empty(IO.Directory.GetFileSystemEntries(Vazia))
+        Assert.False(Rodando(Base))
+    End Sub
+End Class
