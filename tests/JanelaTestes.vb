@@ -9,10 +9,16 @@ Public Class JanelaTestes
         Configuracao.PastaImpressaoBelsaRia = Base & "/impressao/"
     End Sub
 
-    ''' <summary>Shows the window, which runs Form1_Load, and waits for the start-up sequence it begins.</summary>
+    ''' <summary>
+    ''' Shows the window, which runs Form1_Load, and waits for the start-up sequence it begins.
+    ''' Mono raises Load a second time when Load sets ShowInTaskbar, so each sequence is kept.
+    ''' </summary>
     Private Function Abrir() As Form1
         Dim Janela = MyProject.Forms.Form1
+        Dim Sequencias As New List(Of Threading.Thread)
+        AddHandler Janela.Load, Sub() Sequencias.Add(CType(GetType(Form1).GetField("IniciarSat", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Janela), Threading.Thread))
         Janela.Show()
+        Sequencias.ForEach(Sub(Sequencia) Sequencia.Join())
         Aguardar(Janela)
         Return Janela
     End Function
