@@ -3,7 +3,7 @@
 
 ''' <summary>
 ''' Each test gets its own temporary folder; the stand-in programs started in it are ended and the
-''' window the program made is closed after the test.
+''' window the program made is let go after the test.
 ''' </summary>
 Public MustInherit Class Testes
     Implements IDisposable

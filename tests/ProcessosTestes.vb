@@ -2,13 +2,17 @@
 Public Class ProcessosTestes
     Inherits Testes
 
-    <Fact>
-    Sub Fechar_EndsTheProgramOfEachFolderAndNoOther()
+    ''' <summary>Points the three folder settings at new folders holding SATBR, EMAIL and IMPRESSAO; returns their programs.</summary>
+    Private Function TresPastas() As String()
         Configuracao.PastaSatBelsaRia = Pasta("SATBR")
         Configuracao.PastaEmailBelsaRia = Pasta("EMAIL")
         Configuracao.PastaImpressaoBelsaRia = Pasta("IMPRESSAO")
-        Dim Outra = Pasta("SATBR") & "SATBR.exe"
-        Dim Programas = {Configuracao.PastaSatBelsaRia & "SATBR.exe", Configuracao.PastaEmailBelsaRia & "EMAIL.exe", Configuracao.PastaImpressaoBelsaRia & "IMPRESSAO.exe", Outra}
+        Return {Configuracao.PastaSatBelsaRia & "SATBR.exe", Configuracao.PastaEmailBelsaRia & "EMAIL.exe", Configuracao.PastaImpressaoBelsaRia & "IMPRESSAO.exe"}
+    End Function
+
+    <Fact>
+    Sub Fechar_EndsTheProgramOfEachFolderAndNoOther()
+        Dim Programas = TresPastas().Concat({Pasta("SATBR") & "SATBR.exe"}).ToArray()
         For Each Programa In Programas
             Process.Start(Programa)
         Next
@@ -38,19 +42,15 @@ Public Class ProcessosTestes
 
     <Fact>
     Sub IniciarSatForm_ClosesAndReopensAllThree()
-        Configuracao.PastaSatBelsaRia = Pasta("SATBR")
-        Configuracao.PastaEmailBelsaRia = Pasta("EMAIL")
-        Configuracao.PastaImpressaoBelsaRia = Pasta("IMPRESSAO")
-        Dim Antigos = {Process.Start(Configuracao.PastaSatBelsaRia & "SATBR.exe"), Process.Start(Configuracao.PastaEmailBelsaRia & "EMAIL.exe"), Process.Start(Configuracao.PastaImpressaoBelsaRia & "IMPRESSAO.exe")}
+        Dim Programas = TresPastas()
+        Dim Antigos = Programas.Select(Function(p) Process.Start(p)).ToArray()
         Dim Janela = MyProject.Forms.Form1
 
         Chamar(Janela, "IniciarSatForm")
         Aguardar(Janela)
 
         Assert.All(Antigos, Sub(p) Assert.True(p.HasExited))
-        Assert.True(Rodando(Configuracao.PastaSatBelsaRia & "SATBR" & Data & ".exe"))
-        Assert.True(Rodando(Configuracao.PastaEmailBelsaRia & "EMAIL" & Data & ".exe"))
-        Assert.True(Rodando(Configuracao.PastaImpressaoBelsaRia & "IMPRESSAO" & Data & ".exe"))
+        Assert.All(Programas, Sub(p) Assert.True(Rodando(p.Substring(0, p.Length - 4) & Data & ".exe")))
     End Sub
 
     <Fact>
