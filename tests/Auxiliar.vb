@@ -49,11 +49,15 @@ Public MustInherit Class Testes
         Return Objeto.GetType().GetMethod(Nome, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Objeto, Argumentos)
     End Function
 
+    ''' <summary>The thread that the window keeps in its field Nome.</summary>
+    Protected Shared Function Linha(Janela As Form1, Nome As String) As Threading.Thread
+        Return CType(GetType(Form1).GetField(Nome, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Janela), Threading.Thread)
+    End Function
+
     ''' <summary>Waits for every thread that the window has started.</summary>
     Protected Shared Sub Aguardar(Janela As Form1)
         For Each Nome In {"IniciarSat", "FecharSat", "AbrirSat", "FecharEmail", "IniciarEmail", "FecharImpressao", "IniciarImpressao"}
-            Dim Linha = CType(GetType(Form1).GetField(Nome, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Janela), Threading.Thread)
-            If Linha IsNot Nothing Then Linha.Join()
+            If Linha(Janela, Nome) IsNot Nothing Then Linha(Janela, Nome).Join()
         Next
     End Sub
 

@@ -16,7 +16,7 @@ Public Class JanelaTestes
     Private Function Abrir() As Form1
         Dim Janela = MyProject.Forms.Form1
         Dim Sequencias As New List(Of Threading.Thread)
-        AddHandler Janela.Load, Sub() Sequencias.Add(CType(GetType(Form1).GetField("IniciarSat", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Janela), Threading.Thread))
+        AddHandler Janela.Load, Sub() Sequencias.Add(Linha(Janela, "IniciarSat"))
         Janela.Show()
         Sequencias.ForEach(Sub(Sequencia) Sequencia.Join())
         Aguardar(Janela)
