@@ -57,7 +57,8 @@ Public MustInherit Class Testes
     ''' <summary>Waits for every thread that the window has started.</summary>
     Protected Shared Sub Aguardar(Janela As Form1)
         For Each Nome In {"IniciarSat", "FecharSat", "AbrirSat", "FecharEmail", "IniciarEmail", "FecharImpressao", "IniciarImpressao"}
-            If Linha(Janela, Nome) IsNot Nothing Then Linha(Janela, Nome).Join()
+            Dim Fio = Linha(Janela, Nome)
+            If Fio IsNot Nothing Then Fio.Join()
         Next
     End Sub
 
