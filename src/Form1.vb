@@ -24,6 +24,7 @@ Public Class Form1
 #Region "Eventos Load"
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        If IniciarSat IsNot Nothing Then Exit Sub
         Try
             MinimizarRelogio()
             txtOrientacao.Text = "Esse programa é destinado a monitorar o funcionamento do sat fiscal!" & vbCrLf &
@@ -457,10 +458,10 @@ Public Class Form1
     ''' </summary>
     Private Sub MinimizarRelogio()
         Try
+            Me.ShowInTaskbar = False
             Me.Hide()
             ' The argument is the balloon timeout in milliseconds.
             NotifyIcon1.ShowBalloonTip(500)
-            Me.ShowInTaskbar = False
         Catch ex As Exception
 
         End Try

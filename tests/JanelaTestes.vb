@@ -9,16 +9,10 @@ Public Class JanelaTestes
         Configuracao.PastaImpressaoBelsaRia = Base & "/impressao/"
     End Sub
 
-    ''' <summary>
-    ''' Shows the window, which runs Form1_Load, and waits for the start-up sequence it begins.
-    ''' Mono raises Load a second time when Load sets ShowInTaskbar, so each sequence is kept.
-    ''' </summary>
+    ''' <summary>Shows the window, which runs Form1_Load, and waits for the start-up sequence it begins.</summary>
     Private Function Abrir() As Form1
         Dim Janela = MyProject.Forms.Form1
-        Dim Sequencias As New List(Of Threading.Thread)
-        AddHandler Janela.Load, Sub() Sequencias.Add(Linha(Janela, "IniciarSat"))
         Janela.Show()
-        Sequencias.ForEach(Sub(Sequencia) Sequencia.Join())
         Aguardar(Janela)
         Return Janela
     End Function
@@ -73,9 +67,10 @@ Public Class JanelaTestes
     End Sub
 
     <Fact>
-    Sub Tray_MinimizarHidesTheWindowAndShowsTheBalloon_ADoubleClickBringsItBack()
+    Sub Tray_MinimizarHidesTheWindowAndShowsTheBalloon_ADoubleClickBringsItBackWithoutStartingAgain()
         SemPastas()
         Dim Janela = Abrir()
+        Dim Inicio = Linha(Janela, "IniciarSat")
         Dim Baloes = 0
         AddHandler Janela.NotifyIcon1.BalloonTipShown, Sub() Baloes += 1
 
@@ -83,7 +78,8 @@ Public Class JanelaTestes
         Assert.Equal({False, False, True}, {Janela.Visible, Janela.ShowInTaskbar, Baloes = 1})
 
         Chamar(Janela.NotifyIcon1, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
-        Assert.True(Janela.Visible)
+        Assert.Equal({True, True}, {Janela.Visible, Janela.ShowInTaskbar})
+        Assert.Same(Inicio, Linha(Janela, "IniciarSat"))
     End Sub
 
     ''' <summary>Presses the OK or the Cancel button of the dialog that opens next, once it shows.</summary>
