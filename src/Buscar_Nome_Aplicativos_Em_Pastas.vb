@@ -19,8 +19,9 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
 
     Public Sub RenomearAlpicativo(ByVal NomeAplicativo)
         Try
-            ' The name is cut to five characters, so "ABCDEddMMyyyy" becomes "ABCDE" and the file
-            ' renamed is ABCDE.exe.
+            ' The name is cut to five characters, so the file ABCDEddMMyyyy.exe is renamed to ABCDE
+            ' with today's date.
+            Dim NomeOriginal As String = NomeAplicativo
             If NomeAplicativo.Length > 5 Then
                 NomeAplicativo = NomeAplicativo.Substring(0, 5)
             End If
@@ -30,7 +31,7 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
             Data = Now.ToString("ddMMyyyy")
             ' The target is a bare file name, not a path; if it already exists, RenameFile throws
             ' and the outer Catch skips the restart.
-            My.Computer.FileSystem.RenameFile(My.Settings.PastaSatBelsaRia & NomeAplicativo & ".exe", NomeAplicativo & "" & Data & ".exe")
+            My.Computer.FileSystem.RenameFile(My.Settings.PastaSatBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & Data & ".exe")
             NomeAplicativo = BuscarNomeAplicativos_Em_Pasta(My.Settings.PastaSatBelsaRia)
 
             Dim Contador2 As Integer
@@ -93,5 +94,6 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
         proc.Start()
         ' Waits so the kill finishes before the caller renames or restarts anything.
         proc.WaitForExit()
+        proc.Dispose()
     End Sub
 End Module

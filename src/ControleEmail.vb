@@ -24,12 +24,13 @@ Module ControleEmail
         Try
             ' A 5-character name plus the 8-digit ddMMyyyy suffix gives 13 characters, and cutting
             ' to five drops that suffix again before the next rename.
+            Dim NomeOriginal As String = NomeAplicativo
             If NomeAplicativo.Length > 5 Then NomeAplicativo = NomeAplicativo.Substring(0, 5)
             Dim VerificarVezes As Integer = 0
 
             Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
             ' RenameFile takes only the new file name, so the file stays in the same folder.
-            My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe", NomeAplicativo & "" & dtUltimaSincronizacao & ".exe")
+            My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & dtUltimaSincronizacao & ".exe")
 
             NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaEmailBelsaRia)
             Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
@@ -103,7 +104,9 @@ Module ControleEmail
             Next
             If VerificarVezes = 0 Then
                 Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
-                My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe", NomeAplicativo & "" & dtUltimaSincronizacao & ".exe")
+                ' Cut to five characters, as in RenomearAlpicativoEmailbelsaRia, so that a dated name
+                ' is not dated again.
+                My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & "" & dtUltimaSincronizacao & ".exe")
 
                 NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(Pasta)
 
@@ -133,6 +136,7 @@ Module ControleEmail
         ' Blocks until taskkill returns, so the caller goes on only after the kill attempt has
         ' finished.
         prc.WaitForExit()
+        prc.Dispose()
 
     End Sub
 End Module

@@ -23,13 +23,14 @@ Module ControleImpressaobelsaRia
         Try
             ' ddMMyyyy adds 8 digits, so a five-character name becomes 13 characters. Taking the
             ' first five strips that suffix again before the next rename.
+            Dim NomeOriginal As String = NomeAplicativo
             If NomeAplicativo.Length > 5 Then NomeAplicativo = NomeAplicativo.Substring(0, 5)
             Dim VerificarVezes As Integer = 0
 
             Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
             ' Only the new file name is given, so the renamed file stays in
             ' PastaImpressaoBelsaRia.
-            My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeAplicativo & ".exe", NomeAplicativo & "" & dtUltimaSincronizacao & ".exe")
+            My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & dtUltimaSincronizacao & ".exe")
             NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaImpressaoBelsaRia)
             Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             ' The count runs after the listing has already issued taskkill for every exe in the
@@ -97,10 +98,12 @@ Module ControleImpressaobelsaRia
                     VerificarVezes = VerificarVezes + 1
                 End If
             Next
-            ' Rename and restart happen only when nothing with that name is running.
+            ' Rename and restart happen only when nothing with that name is running. The name is cut
+            ' to five characters, as in RenomearAlpicativoImpressao, so that a dated name is not
+            ' dated again.
             If VerificarVezes = 0 Then
                 Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
-                My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeAplicativo & ".exe", NomeAplicativo & "" & dtUltimaSincronizacao & ".exe")
+                My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & "" & dtUltimaSincronizacao & ".exe")
 
                 NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaImpressaoBelsaRia)
 
@@ -130,6 +133,7 @@ Module ControleImpressaobelsaRia
         prc.Start()
         ' Waiting keeps the caller from continuing before taskkill has exited.
         prc.WaitForExit()
+        prc.Dispose()
 
     End Sub
 End Module

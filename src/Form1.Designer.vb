@@ -188,7 +188,7 @@ Partial Class Form1
         Me.cboxHoraFim.Dock = System.Windows.Forms.DockStyle.Fill
         Me.cboxHoraFim.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.8!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cboxHoraFim.FormattingEnabled = True
-        Me.cboxHoraFim.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "05", "06", "07", "08", "09", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "00"})
+        Me.cboxHoraFim.Items.AddRange(New Object() {"01", "02", "03", "04", "05", "06", "07", "08", "09", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "00"})
         Me.cboxHoraFim.Location = New System.Drawing.Point(3, 3)
         Me.cboxHoraFim.Name = "cboxHoraFim"
         Me.cboxHoraFim.Size = New System.Drawing.Size(240, 30)

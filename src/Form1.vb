@@ -257,10 +257,11 @@ Public Class Form1
 
     ''' <summary>
     ''' Returns the name of the last .exe found in the folder, without ".exe", and as a side effect
-    ''' force-kills every .exe in that folder through taskkill. With the default folder
-    ''' "C:\Taltedex_\exeSatBelsaRia\" and a file "App.exe" inside, the result is "App": the folder
-    ''' text, which ends with its separator, is removed. An empty folder returns "", and a missing
-    ''' folder throws, which every caller's Try swallows.
+    ''' force-kills, through taskkill, every process whose image name is that of an .exe in that
+    ''' folder (taskkill /IM takes an image name such as "App.exe", not a path). With the default
+    ''' folder "C:\Taltedex_\exeSatBelsaRia\" and a file "App.exe" inside, the result is "App": the
+    ''' folder text, which ends with its separator, is removed. An empty folder returns "", and a
+    ''' missing folder throws, which every caller's Try swallows.
     ''' </summary>
     Private Function BuscarNomeExeMaIs_Brasil(pasta)
         Dim arquivos() As String
@@ -274,7 +275,7 @@ Public Class Form1
             sem_Pasta = Replace(nomeDoArquivo, CStr("" & pasta & ""), "")
             nomeBelsaRia = Replace(sem_Pasta, ".exe", "")
 
-            Dim NomeExe As String = Replace(nomeDoArquivo, ".exe", "")
+            Dim NomeExe As String = nomeBelsaRia
             KillExecultavel(NomeExe)
         Next
 
@@ -294,6 +295,7 @@ Public Class Form1
         x.StartInfo = p
         x.Start()
         x.WaitForExit()
+        x.Dispose()
     End Sub
 
     Public Sub FecharAplicativoSat(Pasta)
@@ -480,7 +482,9 @@ Public Class Form1
         MinimizarRelogio()
     End Sub
 
-    Private Sub Form1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' A user's close only minimizes to the tray: the program must keep running.
+        e.Cancel = e.CloseReason = CloseReason.UserClosing
         MinimizarRelogio()
     End Sub
 

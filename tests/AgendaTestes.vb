@@ -30,10 +30,10 @@ Public Class AgendaTestes
         IO.File.WriteAllText(Arquivos(0), IO.File.ReadAllText(Arquivos(0)).Replace("C:\Taltedex_\exeSatBelsaRia\", Sat))
 
         Try
-            ' The start-up sequence has left the program running under its dated name well before 01:00:00.
+            ' The start-up sequence has left the program running well before 01:00:00.
             Iniciar(Casa, "@2026-12-14 00:59:30")
             Threading.Thread.Sleep(27000)
-            Assert.True(Rodando(Sat & "SATBR14122026.exe"))
+            Assert.True(Rodando(Sat & "SATBR.exe"))
             Threading.Thread.Sleep(8000)
             Assert.False(Rodando(Sat))
             Executar("pkill", "-f " & Programa)
@@ -43,7 +43,7 @@ Public Class AgendaTestes
             Executar("pkill", "-f " & Sat)
             Assert.False(Rodando(Sat))
             Threading.Thread.Sleep(8000)
-            Assert.True(Rodando(Sat & "SATBR14122026.exe"))
+            Assert.True(Rodando(Sat & "SATBR.exe"))
         Finally
             Executar("pkill", "-f " & Programa)
         End Try

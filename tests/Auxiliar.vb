@@ -22,21 +22,21 @@ Public MustInherit Class Testes
         Dim Caminho = IO.Path.Combine(Base, IO.Path.GetRandomFileName()) & IO.Path.DirectorySeparatorChar
         IO.Directory.CreateDirectory(Caminho)
         For Each Nome In Nomes
-            IO.File.Copy(IO.Path.Combine(AppContext.BaseDirectory, "ProgramaMonitorado.exe"), Caminho & Nome & ".exe")
+            IO.File.Copy(IO.Path.Combine(AppContext.BaseDirectory, "ProgramaMonitorado"), Caminho & Nome & ".exe")
         Next
         Return Caminho
     End Function
 
     ''' <summary>
-    ''' True when a live process runs an .exe whose path starts with Inicio (mono runs it as its
-    ''' first argument); a process that was just started is given two seconds to show it.
+    ''' True when a live process runs an .exe whose path starts with Inicio (as its command, or as
+    ''' mono's argument); a process that was just started is given two seconds to show it.
     ''' </summary>
     Protected Shared Function Rodando(Inicio As String) As Boolean
         For Tentativa = 1 To 20
             For Each d In IO.Directory.GetDirectories("/proc")
                 Try
                     Dim Argumentos = IO.File.ReadAllText(d & "/cmdline").Split(ChrW(0))
-                    If Argumentos.Length > 1 AndAlso Argumentos(1).StartsWith(Inicio) AndAlso Not IO.File.ReadAllText(d & "/stat").Contains(") Z ") Then Return True
+                    If Argumentos.Take(2).Any(Function(a) a.StartsWith(Inicio)) AndAlso Not IO.File.ReadAllText(d & "/stat").Contains(") Z ") Then Return True
                 Catch ex As Exception
                 End Try
             Next

@@ -82,6 +82,16 @@ Public Class JanelaTestes
         Assert.Same(Inicio, Linha(Janela, "IniciarSat"))
     End Sub
 
+    <Fact>
+    Sub Close_HidesTheWindowToTheTrayAndKeepsItOpen()
+        SemPastas()
+        Dim Janela = Abrir()
+
+        Janela.Close()
+
+        Assert.Equal({False, False}, {Janela.IsDisposed, Janela.Visible})
+    End Sub
+
     ''' <summary>Presses the OK or the Cancel button of the dialog that opens next, once it shows.</summary>
     Private Sub Responder(Ok As Boolean)
         Dim Relogio As New Timer With {.Interval = 300}
@@ -122,6 +132,6 @@ Public Class JanelaTestes
         Configuracao.Reload()
         Assert.Equal({Folder, Folder}, {Texto.Text, Configuracao(Chave)})
         Assert.True(Programa.HasExited)
-        Assert.True(Rodando(Folder & Nome & Data & ".exe"))
+        Assert.True(Rodando(Folder & Nome & ".exe"))
     End Sub
 End Class

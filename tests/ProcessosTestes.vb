@@ -10,10 +10,15 @@ Public Class ProcessosTestes
         Return {Configuracao.PastaSatBelsaRia & "SATBR.exe", Configuracao.PastaEmailBelsaRia & "EMAIL.exe", Configuracao.PastaImpressaoBelsaRia & "IMPRESSAO.exe"}
     End Function
 
+    ''' <summary>
+    ''' The programs are the managed stand-in, which mono runs as mono-sgen: only taskkill, given
+    ''' their image names, can find them.
+    ''' </summary>
     <Fact>
-    Sub Fechar_EndsTheProgramOfEachFolderAndNoOther()
-        Dim Programas = TresPastas().Concat({Pasta("SATBR") & "SATBR.exe"}).ToArray()
+    Sub Fechar_EndsTheProgramOfEachFolderThroughItsImageNameAndNoOther()
+        Dim Programas = TresPastas().Concat({Pasta("OUTRO") & "OUTRO.exe"}).ToArray()
         For Each Programa In Programas
+            IO.File.Copy(IO.Path.Combine(AppContext.BaseDirectory, "ProgramaMonitorado.exe"), Programa, True)
             Process.Start(Programa)
         Next
         Assert.All(Programas, Sub(p) Assert.True(Rodando(p)))
@@ -30,14 +35,33 @@ Public Class ProcessosTestes
     <InlineData("MonitoirarSat", "PastaSatBelsaRia", "SATBR")>
     <InlineData("MonitoirarEmail", "PastaEmailBelsaRia", "EMAIL")>
     <InlineData("MonitoirarImpressaoBelsaRia", "PastaImpressaoBelsaRia", "IMPRESSAO")>
-    Sub Monitorar_StartsTheProgramThenRenamesItWithTheDateAndRunsIt(Metodo As String, Chave As String, Nome As String)
+    Sub Monitorar_StartsTheProgramAndLeavesItRunningUnderItsName(Metodo As String, Chave As String, Nome As String)
         Dim Folder = Pasta(Nome)
         Configuracao(Chave) = Folder
 
         Chamar(MyProject.Forms.Form1, Metodo)
 
-        Assert.Equal({Nome & Data & ".exe"}, IO.Directory.GetFiles(Folder).Select(Function(f) IO.Path.GetFileName(f)).ToArray())
-        Assert.True(Rodando(Folder & Nome & Data & ".exe"))
+        Assert.Equal({Nome & ".exe"}, IO.Directory.GetFiles(Folder).Select(Function(f) IO.Path.GetFileName(f)).ToArray())
+        Assert.True(Rodando(Folder & Nome & ".exe"))
+    End Sub
+
+    ''' <summary>
+    ''' The check after the wait finds the program stopped: it is renamed with its first five
+    ''' characters and today's date, also from a name dated on an earlier day, and started.
+    ''' </summary>
+    <Theory>
+    <InlineData("Buscar_Nome_Aplicativos_Em_Pastas", "VerificarSatBelsaRiaDepoisTempoEspera", "PastaSatBelsaRia", "SATBR01011999")>
+    <InlineData("ControleEmail", "VerificarEmailbelsaRiaDepoisTempoEspera", "PastaEmailBelsaRia", "EMAIL")>
+    <InlineData("ControleImpressaobelsaRia", "VerificarImpressaoBelsaRia", "PastaImpressaoBelsaRia", "IMPRE01011999")>
+    Sub Verificar_RenamesAStoppedProgramWithTodaysDateAndStartsIt(Modulo As String, Metodo As String, Chave As String, Nome As String)
+        Dim Folder = Pasta(Nome)
+        Configuracao(Chave) = Folder
+
+        GetType(Form1).Assembly.GetType("ControleServidorBelsaRia." & Modulo).GetMethod(Metodo).Invoke(Nothing, Nothing)
+
+        Dim Novo = Nome.Substring(0, 5) & Data & ".exe"
+        Assert.Equal({Novo}, IO.Directory.GetFiles(Folder).Select(Function(f) IO.Path.GetFileName(f)).ToArray())
+        Assert.True(Rodando(Folder & Novo))
     End Sub
 
     <Fact>
@@ -50,7 +74,7 @@ Public Class ProcessosTestes
         Aguardar(Janela)
 
         Assert.All(Antigos, Sub(p) Assert.True(p.HasExited))
-        Assert.All(Programas, Sub(p) Assert.True(Rodando(p.Substring(0, p.Length - 4) & Data & ".exe")))
+        Assert.All(Programas, Sub(p) Assert.True(Rodando(p)))
     End Sub
 
     <Fact>

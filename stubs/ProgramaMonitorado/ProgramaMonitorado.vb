@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Stand-in for the monitored SAT, e-mail and printing programs, which can't be had here: it only
-''' stays running until it is ended. Copy its .exe into a folder under the monitored name.
+''' stays running until it is ended. Copy the native ProgramaMonitorado that its build bundles
+''' into a folder under the monitored name.
 ''' </summary>
 Module ProgramaMonitorado
     Sub Main()
