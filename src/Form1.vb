@@ -484,7 +484,7 @@ Public Class Form1
 
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' A user's close only minimizes to the tray: the program must keep running.
-        e.Cancel = e.CloseReason = CloseReason.UserClosing
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
         MinimizarRelogio()
     End Sub
 
