@@ -2,8 +2,8 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Each test gets its own temporary folder; the stand-in programs started in it are ended and the
-''' window the program made is let go after the test.
+''' Each test gets its own temporary folder; the stand-in programs started in it are ended, the folder
+''' is removed and the window the program made is let go after the test.
 ''' </summary>
 Public MustInherit Class Testes
     Implements IDisposable
@@ -82,5 +82,6 @@ Public MustInherit Class Testes
     Public Sub Dispose() Implements IDisposable.Dispose
         Largar()
         Executar("pkill", "-f " & Base)
+        If IO.Directory.Exists(Base) Then IO.Directory.Delete(Base, True)
     End Sub
 End Class
