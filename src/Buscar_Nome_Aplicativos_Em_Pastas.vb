@@ -10,14 +10,14 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
             ExeculDatual = Replace(SExeculDatual, ".exe", "")
             Dim Executavel As String
             Executavel = Replace(NomeArquivo, ".exe", "")
-            KillExecultavel(Executavel)
+            KillExecutavel(Executavel)
         Next
         ' Returns the name of the last .exe listed, without extension, or "" when the folder has
         ' none; every .exe found is killed on the way.
         Return ExeculDatual
     End Function
 
-    Public Sub RenomearAlpicativo(ByVal NomeAplicativo)
+    Public Sub RenomearAplicativo(ByVal NomeAplicativo)
         Try
             ' The name is cut to five characters, so the file ABCDEddMMyyyy.exe is renamed to ABCDE
             ' with today's date.
@@ -71,7 +71,7 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
                 End If
             Next
             If Contador = 0 Then
-                RenomearAlpicativo(AplicativoOff)
+                RenomearAplicativo(AplicativoOff)
                 Try
                     Dim caminhoApp As String
                     caminhoApp = My.Settings.PastaSatBelsaRia & AplicativoOff & ".exe"
@@ -86,8 +86,8 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
 
         End Try
     End Sub
-    Private Sub KillExecultavel(ByVal Execultavel)
-        Dim info As New ProcessStartInfo("taskkill", "/F /IM " & Execultavel & ".exe")
+    Private Sub KillExecutavel(ByVal Executavel)
+        Dim info As New ProcessStartInfo("taskkill", "/F /IM " & Executavel & ".exe")
         info.WindowStyle = ProcessWindowStyle.Hidden
         Dim proc As New Process()
         proc.StartInfo = info

@@ -15,12 +15,12 @@ Module ControleEmail
         For Each arquivo As String In IO.Directory.GetFiles(pasta, "*.exe")
             Dim strAux As String = Replace(arquivo, "" & pasta & "", "")
             NomeAplicativo = Replace(strAux, ".exe", "")
-            KillExecultavel(Replace(arquivo, ".exe", ""))
+            KillExecutavel(Replace(arquivo, ".exe", ""))
         Next
         Return NomeAplicativo
     End Function
 
-    Private Sub RenomearAlpicativoEmailbelsaRia(ByVal NomeAplicativo)
+    Private Sub RenomearAplicativoEmailbelsaRia(ByVal NomeAplicativo)
         Try
             ' A 5-character name plus the 8-digit ddMMyyyy suffix gives 13 characters, and cutting
             ' to five drops that suffix again before the next rename.
@@ -70,7 +70,7 @@ Module ControleEmail
                 End If
             Next
             If VerificarVezes = 0 Then
-                RenomearAlpicativoEmailbelsaRia(NomeAplicativo)
+                RenomearAplicativoEmailbelsaRia(NomeAplicativo)
 
                 Try
                     Dim appfile As String = My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe"
@@ -104,7 +104,7 @@ Module ControleEmail
             Next
             If VerificarVezes = 0 Then
                 Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
-                ' Cut to five characters, as in RenomearAlpicativoEmailbelsaRia, so that a dated name
+                ' Cut to five characters, as in RenomearAplicativoEmailbelsaRia, so that a dated name
                 ' is not dated again.
                 My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & "" & dtUltimaSincronizacao & ".exe")
 
@@ -124,11 +124,11 @@ Module ControleEmail
         End Try
     End Sub
 #End Region
-    Private Sub KillExecultavel(ByVal Execultavel)
+    Private Sub KillExecutavel(ByVal Executavel)
 
         ' /F forces the end, /IM matches by image name, and the quotes keep a name with spaces as
         ' one argument.
-        Dim startinfo As New ProcessStartInfo("taskkill", "/F /IM """ & Execultavel & ".exe""")
+        Dim startinfo As New ProcessStartInfo("taskkill", "/F /IM """ & Executavel & ".exe""")
         startinfo.WindowStyle = ProcessWindowStyle.Hidden
         Dim prc As New Process
         prc.StartInfo = startinfo

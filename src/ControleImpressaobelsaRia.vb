@@ -14,12 +14,12 @@ Module ControleImpressaobelsaRia
         For Each arquivo As String In IO.Directory.GetFiles(pasta, "*.exe")
             Dim strAux As String = Replace(arquivo, "" & pasta & "", "")
             NomeAplicativo = Replace(strAux, ".exe", "")
-            KillExecultavel(Replace(arquivo, ".exe", ""))
+            KillExecutavel(Replace(arquivo, ".exe", ""))
         Next
         Return NomeAplicativo
     End Function
 
-    Private Sub RenomearAlpicativoImpressao(ByVal NomeAplicativo)
+    Private Sub RenomearAplicativoImpressao(ByVal NomeAplicativo)
         Try
             ' ddMMyyyy adds 8 digits, so a five-character name becomes 13 characters. Taking the
             ' first five strips that suffix again before the next rename.
@@ -70,7 +70,7 @@ Module ControleImpressaobelsaRia
                 End If
             Next
             If VerificarVezes = 0 Then
-                RenomearAlpicativoImpressao(NomeAplicativo)
+                RenomearAplicativoImpressao(NomeAplicativo)
 
                 Try
                     Dim appfile As String = My.Settings.PastaImpressaoBelsaRia & NomeAplicativo & ".exe"
@@ -99,7 +99,7 @@ Module ControleImpressaobelsaRia
                 End If
             Next
             ' Rename and restart happen only when nothing with that name is running. The name is cut
-            ' to five characters, as in RenomearAlpicativoImpressao, so that a dated name is not
+            ' to five characters, as in RenomearAplicativoImpressao, so that a dated name is not
             ' dated again.
             If VerificarVezes = 0 Then
                 Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
@@ -122,11 +122,11 @@ Module ControleImpressaobelsaRia
     End Sub
 #End Region
 
-    Private Sub KillExecultavel(ByVal Execultavel)
+    Private Sub KillExecutavel(ByVal Executavel)
 
         ' /F forces termination and /IM selects by image name, with the name quoted so spaces
         ' survive.
-        Dim startinfo As New ProcessStartInfo("taskkill", "/F /IM """ & Execultavel & ".exe""")
+        Dim startinfo As New ProcessStartInfo("taskkill", "/F /IM """ & Executavel & ".exe""")
         startinfo.WindowStyle = ProcessWindowStyle.Hidden
         Dim prc As New Process
         prc.StartInfo = startinfo

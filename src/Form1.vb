@@ -92,7 +92,7 @@ Public Class Form1
                 rep = rep + 1
             Loop While rep <= 1000000000
 
-            AbrirSat = New Threading.Thread(AddressOf MonitoirarSat)
+            AbrirSat = New Threading.Thread(AddressOf MonitorarSat)
             AbrirSat.IsBackground = True
             AbrirSat.Start()
 
@@ -110,7 +110,7 @@ Public Class Form1
                 rep = rep + 1
             Loop While rep <= 1000000000
 
-            IniciarEmail = New Threading.Thread(AddressOf MonitoirarEmail)
+            IniciarEmail = New Threading.Thread(AddressOf MonitorarEmail)
             IniciarEmail.IsBackground = True
             IniciarEmail.Start()
 
@@ -129,7 +129,7 @@ Public Class Form1
                 rep = rep + 1
             Loop While rep <= 1000000000
 
-            IniciarImpressao = New Threading.Thread(AddressOf MonitoirarImpressaoBelsaRia)
+            IniciarImpressao = New Threading.Thread(AddressOf MonitorarImpressaoBelsaRia)
             IniciarImpressao.IsBackground = True
             IniciarImpressao.Start()
 
@@ -141,7 +141,7 @@ Public Class Form1
 
 #Region "Monitorando Aplicativos"
 
-    Private Sub MonitoirarEmail()
+    Private Sub MonitorarEmail()
         Try
             Dim contador As Integer = 0
             ' Resolving the name also kills every .exe in the folder, so this always restarts the
@@ -181,7 +181,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub MonitoirarImpressaoBelsaRia()
+    Private Sub MonitorarImpressaoBelsaRia()
         Try
             Dim contador As Integer = 0
             Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaImpressaoBelsaRia))
@@ -216,7 +216,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub MonitoirarSat()
+    Private Sub MonitorarSat()
         Try
             Dim contador As Integer = 0
             Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaSatBelsaRia))
@@ -276,7 +276,7 @@ Public Class Form1
             nomeBelsaRia = Replace(sem_Pasta, ".exe", "")
 
             Dim NomeExe As String = nomeBelsaRia
-            KillExecultavel(NomeExe)
+            KillExecutavel(NomeExe)
         Next
 
         Return nomeBelsaRia
@@ -286,8 +286,8 @@ Public Class Form1
     ''' WaitForExit blocks the calling thread until taskkill ends, so each kill finishes before the
     ''' next file is handled.
     ''' </summary>
-    Public Sub KillExecultavel(Execultavel)
-        Dim p As New ProcessStartInfo("taskkill", "/F /IM """ & Execultavel & ".exe""")
+    Public Sub KillExecutavel(Executavel)
+        Dim p As New ProcessStartInfo("taskkill", "/F /IM """ & Executavel & ".exe""")
 
         p.WindowStyle = ProcessWindowStyle.Hidden
         Dim x As New Process
@@ -315,7 +315,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Public Sub ReabrirAblicativo(Pasta, NomeAplicativoInformado)
+    Public Sub ReabrirAplicativo(Pasta, NomeAplicativoInformado)
         Try
             Dim contador As Integer = 0
             Dim nomeAplicativo As String = CStr(NomeAplicativoInformado)
@@ -375,7 +375,7 @@ Public Class Form1
                 End If
 
                 If lblDataHora.Text = Now.ToString("dd/MM/yyyy") & " " & My.Settings.HoraFim & ":10:00" Then
-                    AbrirSat = New Threading.Thread(AddressOf MonitoirarSat)
+                    AbrirSat = New Threading.Thread(AddressOf MonitorarSat)
                     AbrirSat.IsBackground = True
                     AbrirSat.Start()
                     qtdTeste = 0
@@ -389,7 +389,7 @@ Public Class Form1
                 End If
 
                 If lblDataHora.Text = Now.ToString("dd/MM/yyyy") & " " & My.Settings.HoraFim & ":35:00" Then
-                    IniciarEmail = New Threading.Thread(AddressOf MonitoirarEmail)
+                    IniciarEmail = New Threading.Thread(AddressOf MonitorarEmail)
                     IniciarEmail.IsBackground = True
                     IniciarEmail.Start()
                 End If
@@ -403,7 +403,7 @@ Public Class Form1
                 End If
 
                 If lblDataHora.Text = Now.ToString("dd/MM/yyyy") & " " & My.Settings.HoraFim & ":45:00" Then
-                    IniciarImpressao = New Threading.Thread(AddressOf MonitoirarImpressaoBelsaRia)
+                    IniciarImpressao = New Threading.Thread(AddressOf MonitorarImpressaoBelsaRia)
                     IniciarImpressao.IsBackground = True
                     IniciarImpressao.Start()
                 End If
@@ -520,7 +520,7 @@ Public Class Form1
                     rep = rep + 1
                 Loop While rep <= 10000000000
 
-                AbrirSat = New Threading.Thread(AddressOf MonitoirarSat)
+                AbrirSat = New Threading.Thread(AddressOf MonitorarSat)
                 AbrirSat.IsBackground = True
                 AbrirSat.Start()
 
@@ -551,7 +551,7 @@ Public Class Form1
                     rep = rep + 1
                 Loop While rep <= 10000000000
 
-                IniciarEmail = New Threading.Thread(AddressOf MonitoirarEmail)
+                IniciarEmail = New Threading.Thread(AddressOf MonitorarEmail)
                 IniciarEmail.IsBackground = True
                 IniciarEmail.Start()
 
@@ -578,7 +578,7 @@ Public Class Form1
                     rep = rep + 1
                 Loop While rep <= 10000000000
 
-                IniciarImpressao = New Threading.Thread(AddressOf MonitoirarImpressaoBelsaRia)
+                IniciarImpressao = New Threading.Thread(AddressOf MonitorarImpressaoBelsaRia)
                 IniciarImpressao.IsBackground = True
                 IniciarImpressao.Start()
 

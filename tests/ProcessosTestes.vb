@@ -32,9 +32,9 @@ Public Class ProcessosTestes
     End Sub
 
     <Theory>
-    <InlineData("MonitoirarSat", "PastaSatBelsaRia", "SATBR")>
-    <InlineData("MonitoirarEmail", "PastaEmailBelsaRia", "EMAIL")>
-    <InlineData("MonitoirarImpressaoBelsaRia", "PastaImpressaoBelsaRia", "IMPRESSAO")>
+    <InlineData("MonitorarSat", "PastaSatBelsaRia", "SATBR")>
+    <InlineData("MonitorarEmail", "PastaEmailBelsaRia", "EMAIL")>
+    <InlineData("MonitorarImpressaoBelsaRia", "PastaImpressaoBelsaRia", "IMPRESSAO")>
     Sub Monitorar_StartsTheProgramAndLeavesItRunningUnderItsName(Metodo As String, Chave As String, Nome As String)
         Dim Folder = Pasta(Nome)
         Configuracao(Chave) = Folder
@@ -78,10 +78,10 @@ Public Class ProcessosTestes
     End Sub
 
     <Fact>
-    Sub ReabrirAblicativo_StartsTheProgramWhenNoneRuns()
+    Sub ReabrirAplicativo_StartsTheProgramWhenNoneRuns()
         Dim Folder = Pasta("EMAIL")
 
-        MyProject.Forms.Form1.ReabrirAblicativo(Folder, "EMAIL")
+        MyProject.Forms.Form1.ReabrirAplicativo(Folder, "EMAIL")
 
         Assert.True(Rodando(Folder & "EMAIL.exe"))
     End Sub
@@ -97,10 +97,10 @@ Public Class ProcessosTestes
             Janela.FecharAplicativoSat(Nothing)
             Janela.FecharEmailBelsaRia()
             Janela.FecharImpressaoBelsaRia()
-            For Each Metodo In {"MonitoirarSat", "MonitoirarEmail", "MonitoirarImpressaoBelsaRia"}
+            For Each Metodo In {"MonitorarSat", "MonitorarEmail", "MonitorarImpressaoBelsaRia"}
                 Chamar(Janela, Metodo)
             Next
-            Janela.ReabrirAblicativo(Folder, "SATBR")
+            Janela.ReabrirAplicativo(Folder, "SATBR")
         Next
 
         Assert.Empty(IO.Directory.GetFileSystemEntries(Vazia))
