@@ -2,19 +2,19 @@ Imports System.Diagnostics.Process
 
 Module Buscar_Nome_Aplicativos_Em_Pastas
     Function BuscarNomeAplicativos_Em_Pasta(ByVal pasta)
-        Dim ExeculDatual As String
-        ExeculDatual = ""
+        Dim NomeAplicativo As String
+        NomeAplicativo = ""
         For Each NomeArquivo As String In IO.Directory.GetFiles(pasta, "*.exe")
-            Dim SExeculDatual As String
-            SExeculDatual = Replace(NomeArquivo, "" & pasta & "", "")
-            ExeculDatual = Replace(SExeculDatual, ".exe", "")
+            Dim SemPasta As String
+            SemPasta = Replace(NomeArquivo, "" & pasta & "", "")
+            NomeAplicativo = Replace(SemPasta, ".exe", "")
             Dim Executavel As String
             Executavel = Replace(NomeArquivo, ".exe", "")
             KillExecutavel(Executavel)
         Next
         ' Returns the name of the last .exe listed, without extension, or "" when the folder has
         ' none; every .exe found is killed on the way.
-        Return ExeculDatual
+        Return NomeAplicativo
     End Function
 
     Public Sub RenomearAplicativo(ByVal NomeAplicativo)
@@ -36,8 +36,8 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
 
             Dim Contador2 As Integer
             Contador2 = 0
-            For Each Proccess As Process In Process.GetProcesses
-                If Proccess.ProcessName = NomeAplicativo Then
+            For Each Processo As Process In Process.GetProcesses
+                If Processo.ProcessName = NomeAplicativo Then
                     Contador = Contador + 1
                 End If
             Next
@@ -62,11 +62,11 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
             Contador = 0
             Dim AplicativoOff As String
             AplicativoOff = BuscarNomeAplicativos_Em_Pasta(My.Settings.PastaSatBelsaRia)
-            Dim Proccess As Process
+            Dim Processo As Process
             Dim Contador2 As Integer
             Contador2 = 0
-            For Each Proccess In Process.GetProcesses
-                If Proccess.ProcessName = AplicativoOff Then
+            For Each Processo In Process.GetProcesses
+                If Processo.ProcessName = AplicativoOff Then
                     Contador = Contador + 1
                 End If
             Next

@@ -10,7 +10,7 @@ Module ControleEmail
     ''' Returns the name of the last exe listed, without folder or ".exe", or "" when the folder has
     ''' none. It also runs taskkill for every exe it finds.
     ''' </summary>
-    Public Function BuscarNomeAplicativos_Em_PastaImpressao(ByVal pasta)
+    Public Function BuscarNomeAplicativos_Em_PastaEmail(ByVal pasta)
         Dim NomeAplicativo As String = ""
         For Each arquivo As String In IO.Directory.GetFiles(pasta, "*.exe")
             Dim strAux As String = Replace(arquivo, "" & pasta & "", "")
@@ -28,11 +28,11 @@ Module ControleEmail
             If NomeAplicativo.Length > 5 Then NomeAplicativo = NomeAplicativo.Substring(0, 5)
             Dim VerificarVezes As Integer = 0
 
-            Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
+            Dim Data As String = Now.ToString("ddMMyyyy")
             ' RenameFile takes only the new file name, so the file stays in the same folder.
-            My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & dtUltimaSincronizacao & ".exe")
+            My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & Data & ".exe")
 
-            NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaEmailBelsaRia)
+            NomeAplicativo = BuscarNomeAplicativos_Em_PastaEmail(My.Settings.PastaEmailBelsaRia)
             Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             ' ProcessName carries no ".exe", which is why the bare name is compared.
             For Each p As Process In Process.GetProcesses
@@ -62,7 +62,7 @@ Module ControleEmail
         Try
             Dim VerificarVezes As Integer = 0
             Dim NomeAplicativo As String
-            NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaEmailBelsaRia)
+            NomeAplicativo = BuscarNomeAplicativos_Em_PastaEmail(My.Settings.PastaEmailBelsaRia)
             Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             For Each p As Process In Process.GetProcesses
                 If p.ProcessName = NomeAplicativo Then
@@ -95,7 +95,7 @@ Module ControleEmail
         Try
             Dim VerificarVezes As Integer = 0
             Dim NomeAplicativo As String
-            NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(Pasta)
+            NomeAplicativo = BuscarNomeAplicativos_Em_PastaEmail(Pasta)
             Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             For Each p As Process In Process.GetProcesses
                 If p.ProcessName = NomeAplicativo Then
@@ -103,12 +103,12 @@ Module ControleEmail
                 End If
             Next
             If VerificarVezes = 0 Then
-                Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
+                Dim Data As String = Now.ToString("ddMMyyyy")
                 ' Cut to five characters, as in RenomearAplicativoEmailbelsaRia, so that a dated name
                 ' is not dated again.
-                My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & "" & dtUltimaSincronizacao & ".exe")
+                My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & "" & Data & ".exe")
 
-                NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(Pasta)
+                NomeAplicativo = BuscarNomeAplicativos_Em_PastaEmail(Pasta)
 
                 Try
                     Dim appfile As String = My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe"

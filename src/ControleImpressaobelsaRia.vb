@@ -27,10 +27,10 @@ Module ControleImpressaobelsaRia
             If NomeAplicativo.Length > 5 Then NomeAplicativo = NomeAplicativo.Substring(0, 5)
             Dim VerificarVezes As Integer = 0
 
-            Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
+            Dim Data As String = Now.ToString("ddMMyyyy")
             ' Only the new file name is given, so the renamed file stays in
             ' PastaImpressaoBelsaRia.
-            My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & dtUltimaSincronizacao & ".exe")
+            My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & Data & ".exe")
             NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaImpressaoBelsaRia)
             Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             ' The count runs after the listing has already issued taskkill for every exe in the
@@ -102,8 +102,8 @@ Module ControleImpressaobelsaRia
             ' to five characters, as in RenomearAplicativoImpressao, so that a dated name is not
             ' dated again.
             If VerificarVezes = 0 Then
-                Dim dtUltimaSincronizacao As String = Now.ToString("ddMMyyyy")
-                My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & "" & dtUltimaSincronizacao & ".exe")
+                Dim Data As String = Now.ToString("ddMMyyyy")
+                My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & "" & Data & ".exe")
 
                 NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaImpressaoBelsaRia)
 

@@ -157,11 +157,11 @@ Public Class Form1
             ' Starts the app only when no process with that name exists, hidden.
             If contador = 0 Then
                 Try
-                    Dim Pasta As String = My.Settings.PastaEmailBelsaRia & nomeAplicativo & ".exe"
+                    Dim Aplicativo As String = My.Settings.PastaEmailBelsaRia & nomeAplicativo & ".exe"
 
-                    Dim PInfor As New ProcessStartInfo(Pasta)
-                    PInfor.WindowStyle = ProcessWindowStyle.Hidden
-                    Process.Start(PInfor)
+                    Dim PInfo As New ProcessStartInfo(Aplicativo)
+                    PInfo.WindowStyle = ProcessWindowStyle.Hidden
+                    Process.Start(PInfo)
                 Catch ex As Exception
 
                 End Try
@@ -194,11 +194,11 @@ Public Class Form1
 
             If contador = 0 Then
                 Try
-                    Dim Pasta As String = My.Settings.PastaImpressaoBelsaRia & nomeAplicativo & ".exe"
+                    Dim Aplicativo As String = My.Settings.PastaImpressaoBelsaRia & nomeAplicativo & ".exe"
 
-                    Dim PInfor As New ProcessStartInfo(Pasta)
-                    PInfor.WindowStyle = ProcessWindowStyle.Hidden
-                    Process.Start(PInfor)
+                    Dim PInfo As New ProcessStartInfo(Aplicativo)
+                    PInfo.WindowStyle = ProcessWindowStyle.Hidden
+                    Process.Start(PInfo)
                 Catch ex As Exception
 
                 End Try
@@ -229,11 +229,11 @@ Public Class Form1
 
             If contador = 0 Then
                 Try
-                    Dim Pasta As String = My.Settings.PastaSatBelsaRia & nomeAplicativo & ".exe"
+                    Dim Aplicativo As String = My.Settings.PastaSatBelsaRia & nomeAplicativo & ".exe"
 
-                    Dim PInfor As New ProcessStartInfo(Pasta)
-                    PInfor.WindowStyle = ProcessWindowStyle.Hidden
-                    Process.Start(PInfor)
+                    Dim PInfo As New ProcessStartInfo(Aplicativo)
+                    PInfo.WindowStyle = ProcessWindowStyle.Hidden
+                    Process.Start(PInfo)
                 Catch ex As Exception
 
                 End Try
@@ -287,15 +287,15 @@ Public Class Form1
     ''' next file is handled.
     ''' </summary>
     Public Sub KillExecutavel(Executavel)
-        Dim p As New ProcessStartInfo("taskkill", "/F /IM """ & Executavel & ".exe""")
+        Dim info As New ProcessStartInfo("taskkill", "/F /IM """ & Executavel & ".exe""")
 
-        p.WindowStyle = ProcessWindowStyle.Hidden
-        Dim x As New Process
+        info.WindowStyle = ProcessWindowStyle.Hidden
+        Dim proc As New Process
 
-        x.StartInfo = p
-        x.Start()
-        x.WaitForExit()
-        x.Dispose()
+        proc.StartInfo = info
+        proc.Start()
+        proc.WaitForExit()
+        proc.Dispose()
     End Sub
 
     Public Sub FecharAplicativoSat(Pasta)
@@ -332,9 +332,9 @@ Public Class Form1
                     ' separator, as the folder settings do.
                     Dim Aplicativo As String = CStr(Pasta & nomeAplicativo & ".exe")
 
-                    Dim PInfor As New ProcessStartInfo(Aplicativo)
-                    PInfor.WindowStyle = ProcessWindowStyle.Hidden
-                    Process.Start(PInfor)
+                    Dim PInfo As New ProcessStartInfo(Aplicativo)
+                    PInfo.WindowStyle = ProcessWindowStyle.Hidden
+                    Process.Start(PInfo)
                 Catch ex As Exception
 
                 End Try
