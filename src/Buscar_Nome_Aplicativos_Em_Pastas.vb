@@ -6,11 +6,9 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
         NomeAplicativo = ""
         For Each NomeArquivo As String In IO.Directory.GetFiles(pasta, "*.exe")
             Dim SemPasta As String
-            SemPasta = Replace(NomeArquivo, "" & pasta & "", "")
+            SemPasta = Replace(NomeArquivo, pasta, "")
             NomeAplicativo = Replace(SemPasta, ".exe", "")
-            Dim Executavel As String
-            Executavel = Replace(NomeArquivo, ".exe", "")
-            KillExecutavel(Executavel)
+            KillExecutavel(Replace(NomeArquivo, ".exe", ""))
         Next
         ' Returns the name of the last .exe listed, without extension, or "" when the folder has
         ' none; every .exe found is killed on the way.
@@ -31,11 +29,9 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
             Data = Now.ToString("ddMMyyyy")
             ' The target is a bare file name, not a path; if it already exists, RenameFile throws
             ' and the outer Catch skips the restart.
-            My.Computer.FileSystem.RenameFile(My.Settings.PastaSatBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & Data & ".exe")
+            My.Computer.FileSystem.RenameFile(My.Settings.PastaSatBelsaRia & NomeOriginal & ".exe", NomeAplicativo & Data & ".exe")
             NomeAplicativo = BuscarNomeAplicativos_Em_Pasta(My.Settings.PastaSatBelsaRia)
 
-            Dim Contador2 As Integer
-            Contador2 = 0
             For Each Processo As Process In Process.GetProcesses
                 If Processo.ProcessName = NomeAplicativo Then
                     Contador = Contador + 1
@@ -63,8 +59,6 @@ Module Buscar_Nome_Aplicativos_Em_Pastas
             Dim AplicativoOff As String
             AplicativoOff = BuscarNomeAplicativos_Em_Pasta(My.Settings.PastaSatBelsaRia)
             Dim Processo As Process
-            Dim Contador2 As Integer
-            Contador2 = 0
             For Each Processo In Process.GetProcesses
                 If Processo.ProcessName = AplicativoOff Then
                     Contador = Contador + 1

@@ -13,7 +13,7 @@ Module ControleEmail
     Public Function BuscarNomeAplicativos_Em_PastaEmail(ByVal pasta)
         Dim NomeAplicativo As String = ""
         For Each arquivo As String In IO.Directory.GetFiles(pasta, "*.exe")
-            Dim strAux As String = Replace(arquivo, "" & pasta & "", "")
+            Dim strAux As String = Replace(arquivo, pasta, "")
             NomeAplicativo = Replace(strAux, ".exe", "")
             KillExecutavel(Replace(arquivo, ".exe", ""))
         Next
@@ -30,10 +30,9 @@ Module ControleEmail
 
             Dim Data As String = Now.ToString("ddMMyyyy")
             ' RenameFile takes only the new file name, so the file stays in the same folder.
-            My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & Data & ".exe")
+            My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeOriginal & ".exe", NomeAplicativo & Data & ".exe")
 
             NomeAplicativo = BuscarNomeAplicativos_Em_PastaEmail(My.Settings.PastaEmailBelsaRia)
-            Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             ' ProcessName carries no ".exe", which is why the bare name is compared.
             For Each p As Process In Process.GetProcesses
                 If p.ProcessName = NomeAplicativo Then
@@ -63,7 +62,6 @@ Module ControleEmail
             Dim VerificarVezes As Integer = 0
             Dim NomeAplicativo As String
             NomeAplicativo = BuscarNomeAplicativos_Em_PastaEmail(My.Settings.PastaEmailBelsaRia)
-            Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             For Each p As Process In Process.GetProcesses
                 If p.ProcessName = NomeAplicativo Then
                     VerificarVezes = VerificarVezes + 1
@@ -96,7 +94,6 @@ Module ControleEmail
             Dim VerificarVezes As Integer = 0
             Dim NomeAplicativo As String
             NomeAplicativo = BuscarNomeAplicativos_Em_PastaEmail(Pasta)
-            Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             For Each p As Process In Process.GetProcesses
                 If p.ProcessName = NomeAplicativo Then
                     VerificarVezes = VerificarVezes + 1
@@ -106,7 +103,7 @@ Module ControleEmail
                 Dim Data As String = Now.ToString("ddMMyyyy")
                 ' Cut to five characters, as in RenomearAplicativoEmailbelsaRia, so that a dated name
                 ' is not dated again.
-                My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & "" & Data & ".exe")
+                My.Computer.FileSystem.RenameFile(My.Settings.PastaEmailBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & Data & ".exe")
 
                 NomeAplicativo = BuscarNomeAplicativos_Em_PastaEmail(Pasta)
 

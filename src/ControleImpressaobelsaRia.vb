@@ -12,7 +12,7 @@ Module ControleImpressaobelsaRia
     Public Function BuscarNomeAplicativos_Em_PastaImpressao(ByVal pasta)
         Dim NomeAplicativo As String = ""
         For Each arquivo As String In IO.Directory.GetFiles(pasta, "*.exe")
-            Dim strAux As String = Replace(arquivo, "" & pasta & "", "")
+            Dim strAux As String = Replace(arquivo, pasta, "")
             NomeAplicativo = Replace(strAux, ".exe", "")
             KillExecutavel(Replace(arquivo, ".exe", ""))
         Next
@@ -30,9 +30,8 @@ Module ControleImpressaobelsaRia
             Dim Data As String = Now.ToString("ddMMyyyy")
             ' Only the new file name is given, so the renamed file stays in
             ' PastaImpressaoBelsaRia.
-            My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeOriginal & ".exe", NomeAplicativo & "" & Data & ".exe")
+            My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeOriginal & ".exe", NomeAplicativo & Data & ".exe")
             NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaImpressaoBelsaRia)
-            Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             ' The count runs after the listing has already issued taskkill for every exe in the
             ' folder.
             For Each p As Process In Process.GetProcesses
@@ -63,7 +62,6 @@ Module ControleImpressaobelsaRia
             Dim VerificarVezes As Integer = 0
             Dim NomeAplicativo As String
             NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaImpressaoBelsaRia)
-            Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             For Each p As Process In Process.GetProcesses
                 If p.ProcessName = NomeAplicativo Then
                     VerificarVezes = VerificarVezes + 1
@@ -92,7 +90,6 @@ Module ControleImpressaobelsaRia
             Dim VerificarVezes As Integer = 0
             Dim NomeAplicativo As String
             NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaImpressaoBelsaRia)
-            Dim VerificarVezesNomeAplicativoNaLista As Integer = 0
             For Each p As Process In Process.GetProcesses
                 If p.ProcessName = NomeAplicativo Then
                     VerificarVezes = VerificarVezes + 1
@@ -103,7 +100,7 @@ Module ControleImpressaobelsaRia
             ' dated again.
             If VerificarVezes = 0 Then
                 Dim Data As String = Now.ToString("ddMMyyyy")
-                My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & "" & Data & ".exe")
+                My.Computer.FileSystem.RenameFile(My.Settings.PastaImpressaoBelsaRia & NomeAplicativo & ".exe", Left(NomeAplicativo, 5) & Data & ".exe")
 
                 NomeAplicativo = BuscarNomeAplicativos_Em_PastaImpressao(My.Settings.PastaImpressaoBelsaRia)
 

@@ -146,7 +146,7 @@ Public Class Form1
             Dim contador As Integer = 0
             ' Resolving the name also kills every .exe in the folder, so this always restarts the
             ' app rather than only checking it.
-            Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaEmailBelsaRia))
+            Dim nomeAplicativo As String = BuscarNomeExeMaIs_Brasil(My.Settings.PastaEmailBelsaRia)
 
             For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo Then
@@ -184,7 +184,7 @@ Public Class Form1
     Private Sub MonitorarImpressaoBelsaRia()
         Try
             Dim contador As Integer = 0
-            Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaImpressaoBelsaRia))
+            Dim nomeAplicativo As String = BuscarNomeExeMaIs_Brasil(My.Settings.PastaImpressaoBelsaRia)
 
             For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo Then
@@ -219,7 +219,7 @@ Public Class Form1
     Private Sub MonitorarSat()
         Try
             Dim contador As Integer = 0
-            Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaSatBelsaRia))
+            Dim nomeAplicativo As String = BuscarNomeExeMaIs_Brasil(My.Settings.PastaSatBelsaRia)
 
             For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo Then
@@ -269,14 +269,13 @@ Public Class Form1
         Dim nomeBelsaRia As String = ""
         Dim sem_Pasta As String
 
-        arquivos = System.IO.Directory.GetFiles(CStr(pasta), "*.exe")
+        arquivos = System.IO.Directory.GetFiles(pasta, "*.exe")
 
         For Each nomeDoArquivo In arquivos
-            sem_Pasta = Replace(nomeDoArquivo, CStr("" & pasta & ""), "")
+            sem_Pasta = Replace(nomeDoArquivo, pasta, "")
             nomeBelsaRia = Replace(sem_Pasta, ".exe", "")
 
-            Dim NomeExe As String = nomeBelsaRia
-            KillExecutavel(NomeExe)
+            KillExecutavel(nomeBelsaRia)
         Next
 
         Return nomeBelsaRia
@@ -301,7 +300,7 @@ Public Class Form1
     Public Sub FecharAplicativoSat(Pasta)
         Try
             Dim contador As Integer = 0
-            Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaSatBelsaRia))
+            Dim nomeAplicativo As String = BuscarNomeExeMaIs_Brasil(My.Settings.PastaSatBelsaRia)
 
             For Each process As Process In Process.GetProcesses()
                 ' ProcessName never holds a "\", so none is left in the name compared with it.
@@ -318,7 +317,7 @@ Public Class Form1
     Public Sub ReabrirAplicativo(Pasta, NomeAplicativoInformado)
         Try
             Dim contador As Integer = 0
-            Dim nomeAplicativo As String = CStr(NomeAplicativoInformado)
+            Dim nomeAplicativo As String = NomeAplicativoInformado
 
             For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo Then
@@ -330,7 +329,7 @@ Public Class Form1
                 Try
                     ' Pasta is joined to the name by plain concatenation, so Pasta ends with a
                     ' separator, as the folder settings do.
-                    Dim Aplicativo As String = CStr(Pasta & nomeAplicativo & ".exe")
+                    Dim Aplicativo As String = Pasta & nomeAplicativo & ".exe"
 
                     Dim PInfo As New ProcessStartInfo(Aplicativo)
                     PInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -420,7 +419,7 @@ Public Class Form1
     Public Sub FecharImpressaoBelsaRia()
         Try
             Dim contador As Integer = 0
-            Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaImpressaoBelsaRia))
+            Dim nomeAplicativo As String = BuscarNomeExeMaIs_Brasil(My.Settings.PastaImpressaoBelsaRia)
 
             For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo.Replace("\", "") Then ' I used this line of code to specify the process i needed to kill, ur welcome to edit..
@@ -437,7 +436,7 @@ Public Class Form1
     Public Sub FecharEmailBelsaRia()
         Try
             Dim contador As Integer = 0
-            Dim nomeAplicativo As String = CStr(BuscarNomeExeMaIs_Brasil(My.Settings.PastaEmailBelsaRia))
+            Dim nomeAplicativo As String = BuscarNomeExeMaIs_Brasil(My.Settings.PastaEmailBelsaRia)
 
             For Each process As Process In Process.GetProcesses()
                 If process.ProcessName = nomeAplicativo.Replace("\", "") Then ' I used this line of code to specify the process i needed to kill, ur welcome to edit..
